@@ -1,0 +1,3 @@
+Public Class eMail_Adjuntos
+    Public cArchivo As String
+End Class

@@ -1,0 +1,3 @@
+Public Class eMail_Correos
+    Public cDireccion As String
+End Class
