@@ -499,7 +499,7 @@ Public Class Form1
         Dim Inicializar_Ok As Boolean = oFE.Inicializar(nombreCertificado, cuitRepresentante, XmlRepresentante, WsaaUrl, WsfeUrl, WsfeConx)
 
         If (Inicializar_Ok = False) Then
-            MessageBox.Show("Se ha producido un error en la inicialización del comprobante. " & oFE.Nro_CAE & ". VERIFIQUE.")
+            MessageBox.Show("Se ha producido un error en la inicialización del comprobante. " & oFE.cErrorFE & ". VERIFIQUE.")
             Return False
         End If
 

@@ -421,6 +421,814 @@ Namespace WS_Consulta_CUIT
         End Property
     End Class
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2117.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://a4.soap.ws.server.puc.sr/"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class personaReturn
+        
+        Private personaField As persona
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property persona() As persona
+            Get
+                Return Me.personaField
+            End Get
+            Set
+                Me.personaField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2117.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://a4.soap.ws.server.puc.sr/"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class persona
+        
+        Private idPersonaField As Long
+        
+        Private apellidoField As String
+        
+        Private nombreField As String
+        
+        Private razonSocialField As String
+        
+        Private tipoPersonaField As String
+        
+        Private tipoClaveField As String
+        
+        Private estadoClaveField As String
+        
+        Private tipoDocumentoField As String
+        
+        Private numeroDocumentoField As String
+        
+        Private mesCierreField As Integer
+        
+        Private fechaInscripcionField As Date
+        
+        Private fechaContratoSocialField As Date
+        
+        Private fechaFallecimientoField As Date
+        
+        Private fechaNacimientoField As Date
+        
+        Private fechaJubiladoField As Date
+        
+        Private fechaVencimientoMigracionField As Date
+        
+        Private sexoField As String
+        
+        Private formaJuridicaField As String
+        
+        Private porcentajeCapitalNacionalField As Double
+        
+        Private leyJubilacionField As Integer
+        
+        Private numeroInscripcionField As Long
+        
+        Private organismoInscripcionField As String
+        
+        Private localidadInscripcionField As String
+        
+        Private provinciaInscripcionField As String
+        
+        Private tipoResidenciaField As String
+        
+        Private cantidadSociosEmpresaMonoField As Integer
+        
+        Private tipoOrganismoOriginanteField As String
+        
+        Private organismoOriginanteField As String
+        
+        Private dependenciaField As dependencia
+        
+        Private actividadField() As actividad
+        
+        Private domicilioField() As domicilio
+        
+        Private impuestoField() As impuesto
+        
+        Private categoriaField() As categoria
+        
+        Private regimenField() As regimen
+        
+        Private relacionField() As relacion
+        
+        Private telefonoField() As telefono
+        
+        Private emailField() As email
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property idPersona() As Long
+            Get
+                Return Me.idPersonaField
+            End Get
+            Set
+                Me.idPersonaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property apellido() As String
+            Get
+                Return Me.apellidoField
+            End Get
+            Set
+                Me.apellidoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property nombre() As String
+            Get
+                Return Me.nombreField
+            End Get
+            Set
+                Me.nombreField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property razonSocial() As String
+            Get
+                Return Me.razonSocialField
+            End Get
+            Set
+                Me.razonSocialField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property tipoPersona() As String
+            Get
+                Return Me.tipoPersonaField
+            End Get
+            Set
+                Me.tipoPersonaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property tipoClave() As String
+            Get
+                Return Me.tipoClaveField
+            End Get
+            Set
+                Me.tipoClaveField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property estadoClave() As String
+            Get
+                Return Me.estadoClaveField
+            End Get
+            Set
+                Me.estadoClaveField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property tipoDocumento() As String
+            Get
+                Return Me.tipoDocumentoField
+            End Get
+            Set
+                Me.tipoDocumentoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property numeroDocumento() As String
+            Get
+                Return Me.numeroDocumentoField
+            End Get
+            Set
+                Me.numeroDocumentoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property mesCierre() As Integer
+            Get
+                Return Me.mesCierreField
+            End Get
+            Set
+                Me.mesCierreField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property fechaInscripcion() As Date
+            Get
+                Return Me.fechaInscripcionField
+            End Get
+            Set
+                Me.fechaInscripcionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property fechaContratoSocial() As Date
+            Get
+                Return Me.fechaContratoSocialField
+            End Get
+            Set
+                Me.fechaContratoSocialField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property fechaFallecimiento() As Date
+            Get
+                Return Me.fechaFallecimientoField
+            End Get
+            Set
+                Me.fechaFallecimientoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property fechaNacimiento() As Date
+            Get
+                Return Me.fechaNacimientoField
+            End Get
+            Set
+                Me.fechaNacimientoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property fechaJubilado() As Date
+            Get
+                Return Me.fechaJubiladoField
+            End Get
+            Set
+                Me.fechaJubiladoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property fechaVencimientoMigracion() As Date
+            Get
+                Return Me.fechaVencimientoMigracionField
+            End Get
+            Set
+                Me.fechaVencimientoMigracionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property sexo() As String
+            Get
+                Return Me.sexoField
+            End Get
+            Set
+                Me.sexoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property formaJuridica() As String
+            Get
+                Return Me.formaJuridicaField
+            End Get
+            Set
+                Me.formaJuridicaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property porcentajeCapitalNacional() As Double
+            Get
+                Return Me.porcentajeCapitalNacionalField
+            End Get
+            Set
+                Me.porcentajeCapitalNacionalField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property leyJubilacion() As Integer
+            Get
+                Return Me.leyJubilacionField
+            End Get
+            Set
+                Me.leyJubilacionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property numeroInscripcion() As Long
+            Get
+                Return Me.numeroInscripcionField
+            End Get
+            Set
+                Me.numeroInscripcionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property organismoInscripcion() As String
+            Get
+                Return Me.organismoInscripcionField
+            End Get
+            Set
+                Me.organismoInscripcionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property localidadInscripcion() As String
+            Get
+                Return Me.localidadInscripcionField
+            End Get
+            Set
+                Me.localidadInscripcionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property provinciaInscripcion() As String
+            Get
+                Return Me.provinciaInscripcionField
+            End Get
+            Set
+                Me.provinciaInscripcionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property tipoResidencia() As String
+            Get
+                Return Me.tipoResidenciaField
+            End Get
+            Set
+                Me.tipoResidenciaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property cantidadSociosEmpresaMono() As Integer
+            Get
+                Return Me.cantidadSociosEmpresaMonoField
+            End Get
+            Set
+                Me.cantidadSociosEmpresaMonoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property tipoOrganismoOriginante() As String
+            Get
+                Return Me.tipoOrganismoOriginanteField
+            End Get
+            Set
+                Me.tipoOrganismoOriginanteField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property organismoOriginante() As String
+            Get
+                Return Me.organismoOriginanteField
+            End Get
+            Set
+                Me.organismoOriginanteField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property dependencia() As dependencia
+            Get
+                Return Me.dependenciaField
+            End Get
+            Set
+                Me.dependenciaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("actividad", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property actividad() As actividad()
+            Get
+                Return Me.actividadField
+            End Get
+            Set
+                Me.actividadField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("domicilio", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property domicilio() As domicilio()
+            Get
+                Return Me.domicilioField
+            End Get
+            Set
+                Me.domicilioField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("impuesto", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property impuesto() As impuesto()
+            Get
+                Return Me.impuestoField
+            End Get
+            Set
+                Me.impuestoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("categoria", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property categoria() As categoria()
+            Get
+                Return Me.categoriaField
+            End Get
+            Set
+                Me.categoriaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("regimen", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property regimen() As regimen()
+            Get
+                Return Me.regimenField
+            End Get
+            Set
+                Me.regimenField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("relacion", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property relacion() As relacion()
+            Get
+                Return Me.relacionField
+            End Get
+            Set
+                Me.relacionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("telefono", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property telefono() As telefono()
+            Get
+                Return Me.telefonoField
+            End Get
+            Set
+                Me.telefonoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("email", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property email() As email()
+            Get
+                Return Me.emailField
+            End Get
+            Set
+                Me.emailField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2117.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://a4.soap.ws.server.puc.sr/"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class domicilio
+        
+        Private tipoDomicilioField As String
+        
+        Private direccionField As String
+        
+        Private codPostalField As String
+        
+        Private localidadField As String
+        
+        Private idProvinciaField As Integer
+        
+        Private descripcionProvinciaField As String
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property tipoDomicilio() As String
+            Get
+                Return Me.tipoDomicilioField
+            End Get
+            Set
+                Me.tipoDomicilioField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property direccion() As String
+            Get
+                Return Me.direccionField
+            End Get
+            Set
+                Me.direccionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property codPostal() As String
+            Get
+                Return Me.codPostalField
+            End Get
+            Set
+                Me.codPostalField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property localidad() As String
+            Get
+                Return Me.localidadField
+            End Get
+            Set
+                Me.localidadField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property idProvincia() As Integer
+            Get
+                Return Me.idProvinciaField
+            End Get
+            Set
+                Me.idProvinciaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property descripcionProvincia() As String
+            Get
+                Return Me.descripcionProvinciaField
+            End Get
+            Set
+                Me.descripcionProvinciaField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2117.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://a4.soap.ws.server.puc.sr/"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class actividad
+        
+        Private idActividadField As Long
+        
+        Private descripcionActividadField As String
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property idActividad() As Long
+            Get
+                Return Me.idActividadField
+            End Get
+            Set
+                Me.idActividadField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property descripcionActividad() As String
+            Get
+                Return Me.descripcionActividadField
+            End Get
+            Set
+                Me.descripcionActividadField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2117.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://a4.soap.ws.server.puc.sr/"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class impuesto
+        
+        Private idImpuestoField As Integer
+        
+        Private descripcionImpuestoField As String
+        
+        Private estadoField As String
+        
+        Private periodoField As Integer
+        
+        Private diaPeriodoField As Integer
+        
+        Private ffInscripcionField As Date
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property idImpuesto() As Integer
+            Get
+                Return Me.idImpuestoField
+            End Get
+            Set
+                Me.idImpuestoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property descripcionImpuesto() As String
+            Get
+                Return Me.descripcionImpuestoField
+            End Get
+            Set
+                Me.descripcionImpuestoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property estado() As String
+            Get
+                Return Me.estadoField
+            End Get
+            Set
+                Me.estadoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property periodo() As Integer
+            Get
+                Return Me.periodoField
+            End Get
+            Set
+                Me.periodoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property diaPeriodo() As Integer
+            Get
+                Return Me.diaPeriodoField
+            End Get
+            Set
+                Me.diaPeriodoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property ffInscripcion() As Date
+            Get
+                Return Me.ffInscripcionField
+            End Get
+            Set
+                Me.ffInscripcionField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2117.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://a4.soap.ws.server.puc.sr/"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class categoria
+        
+        Private idCategoriaField As Integer
+        
+        Private descripcionCategoriaField As String
+        
+        Private estadoField As String
+        
+        Private idImpuestoField As Integer
+        
+        Private periodoField As Integer
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property idCategoria() As Integer
+            Get
+                Return Me.idCategoriaField
+            End Get
+            Set
+                Me.idCategoriaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property descripcionCategoria() As String
+            Get
+                Return Me.descripcionCategoriaField
+            End Get
+            Set
+                Me.descripcionCategoriaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property estado() As String
+            Get
+                Return Me.estadoField
+            End Get
+            Set
+                Me.estadoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property idImpuesto() As Integer
+            Get
+                Return Me.idImpuestoField
+            End Get
+            Set
+                Me.idImpuestoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property periodo() As Integer
+            Get
+                Return Me.periodoField
+            End Get
+            Set
+                Me.periodoField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2117.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://a4.soap.ws.server.puc.sr/"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class email
+        
+        Private direccionField As String
+        
+        Private tipoEmailField As String
+        
+        Private estadoField As String
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property direccion() As String
+            Get
+                Return Me.direccionField
+            End Get
+            Set
+                Me.direccionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property tipoEmail() As String
+            Get
+                Return Me.tipoEmailField
+            End Get
+            Set
+                Me.tipoEmailField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property estado() As String
+            Get
+                Return Me.estadoField
+            End Get
+            Set
+                Me.estadoField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2117.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://a4.soap.ws.server.puc.sr/"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class dependencia
+        
+        Private idDependenciaField As Integer
+        
+        Private descripcionDependenciaField As String
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property idDependencia() As Integer
+            Get
+                Return Me.idDependenciaField
+            End Get
+            Set
+                Me.idDependenciaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
+        Public Property descripcionDependencia() As String
+            Get
+                Return Me.descripcionDependenciaField
+            End Get
+            Set
+                Me.descripcionDependenciaField = value
+            End Set
+        End Property
+    End Class
+    
 End Namespace
 
 Namespace WS_Consulta_CUIT
@@ -576,6 +1384,27 @@ Namespace WS_Consulta_CUIT
             End If
             Return false
         End Function
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.2053.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class dummyCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As dummyReturn
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),dummyReturn)
+            End Get
+        End Property
     End Class
     
     

@@ -8,6 +8,7 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
+Namespace WS_FE
 
 ''' <summary>
 ''' XmlSerializer matches XML to this class by the class name and the namespace URI. Changing
@@ -665,118 +666,6 @@ Public Class FERegXReqResponse
     End Property
 End Class
 
-''' <summary>
-''' This is the event-args type for the async call. Read Result only in the completion handler,
-''' after checking Error and Cancelled, or let Result throw.
-''' </summary>
-<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
- System.Diagnostics.DebuggerStepThroughAttribute()>  _
-Public Class FEParamGetTiposMonedasCompletedEventArgs
-    Inherits System.ComponentModel.AsyncCompletedEventArgs
-    
-    Private results() As Object
-    
-    ''' <summary>
-    ''' The constructor is Friend, so only code in this assembly can build these args. The
-    ''' results array is stored as given, with no copy or length check.
-    ''' </summary>
-    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
-        MyBase.New(exception, cancelled, userState)
-        ' The reference is kept as is. A later change to the caller's array shows up in
-        ' Result.
-        Me.results = results
-    End Sub
-    
-    Public ReadOnly Property Result() As MonedaResponse
-        Get
-            ' RaiseExceptionIfNecessary must come before the cast. If the call failed, it
-            ' throws a TargetInvocationException wrapping Error, and if it was cancelled, an
-            ' InvalidOperationException. Without it, reading results(0) after a failure could
-            ' fail with a less clear error or return Nothing.
-            Me.RaiseExceptionIfNecessary
-            ' Only element 0 of the results array is read. CType passes Nothing through and
-            ' throws InvalidCastException if that element is of another type.
-            Return CType(Me.results(0),MonedaResponse)
-        End Get
-    End Property
-End Class
-
-''' <summary>
-''' The layout matches the other completed-args classes. Only the cast target differs.
-''' </summary>
-<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
- System.Diagnostics.DebuggerStepThroughAttribute()>  _
-Public Class FEParamGetTiposOpcionalCompletedEventArgs
-    Inherits System.ComponentModel.AsyncCompletedEventArgs
-    
-    Private results() As Object
-    
-    ''' <summary>
-    ''' The exception, cancelled and userState arguments go straight to AsyncCompletedEventArgs,
-    ''' which exposes them as Error, Cancelled and UserState.
-    ''' </summary>
-    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
-        MyBase.New(exception, cancelled, userState)
-        Me.results = results
-    End Sub
-    
-    ''' <summary>
-    ''' Every read of Result repeats the exception check and the cast. Nothing is cached.
-    ''' </summary>
-    Public ReadOnly Property Result() As OpcionalTipoResponse
-        Get
-            Me.RaiseExceptionIfNecessary
-            ' As above, the exception check comes first, then element 0 is cast. Keep that
-            ' order when editing.
-            Return CType(Me.results(0),OpcionalTipoResponse)
-        End Get
-    End Property
-End Class
-
-<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
- System.Diagnostics.DebuggerStepThroughAttribute()>  _
-Public Class FEParamGetTiposDocCompletedEventArgs
-    Inherits System.ComponentModel.AsyncCompletedEventArgs
-    
-    Private results() As Object
-    
-    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
-        MyBase.New(exception, cancelled, userState)
-        Me.results = results
-    End Sub
-    
-    Public ReadOnly Property Result() As DocTipoResponse
-        Get
-            Me.RaiseExceptionIfNecessary
-            ' DocTipoResponse is cast here with the same rules: the exception check runs
-            ' first, and a null element yields Nothing.
-            Return CType(Me.results(0),DocTipoResponse)
-        End Get
-    End Property
-End Class
-
-<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
- System.Diagnostics.DebuggerStepThroughAttribute()>  _
-Public Class FEParamGetTiposIvaCompletedEventArgs
-    Inherits System.ComponentModel.AsyncCompletedEventArgs
-    
-    Private results() As Object
-    
-    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
-        MyBase.New(exception, cancelled, userState)
-        Me.results = results
-    End Sub
-    
-    Public ReadOnly Property Result() As IvaTipoResponse
-        Get
-            Me.RaiseExceptionIfNecessary
-            ' Same pattern. A cancelled lookup throws here instead of returning a partial
-            ' IvaTipoResponse.
-            Return CType(Me.results(0),IvaTipoResponse)
-        End Get
-    End Property
-End Class
-
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
  System.Diagnostics.DebuggerStepThroughAttribute()>  _
 Public Class FEParamGetTiposTributosCompletedEventArgs
@@ -798,3 +687,4 @@ Public Class FEParamGetTiposTributosCompletedEventArgs
         End Get
     End Property
 End Class
+End Namespace

@@ -6,6 +6,7 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
+Namespace WS_FE
 
 ''' <summary>
 ''' SOAP client for the electronic invoicing service. Each operation has a blocking function,
@@ -76,7 +77,7 @@ Public Class Service
         ' Assigning through Me.Url runs the shadowed setter below while the flag is still
         ' False. The endpoint comes from application settings, so changing the configured
         ' value changes which server every call goes to.
-        Me.Url = My.MySettings.Default.WSFv1_Interface_ar_gov_afip_wswhomo_Service
+        Me.Url = My.MySettings.Default.Web_Service_FE_WS_FE_Service
         ' Only a host named localhost with a port of 1024 or more counts as local. For any
         ' other endpoint, default credentials stay as the base class has them. The flag is
         ' then set, so the Url setter never changes them.
@@ -668,6 +669,12 @@ Public Class Service
         End If
     End Sub
     
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ar.gov.afip.dif.FEV1/FEParamGetTiposPaises", RequestNamespace:="http://ar.gov.afip.dif.FEV1/", ResponseNamespace:="http://ar.gov.afip.dif.FEV1/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function FEParamGetTiposPaises(ByVal Auth As FEAuthRequest) As FEPaisResponse
+        Dim results() As Object = Me.Invoke("FEParamGetTiposPaises", New Object() {Auth})
+        Return CType(results(0),FEPaisResponse)
+    End Function
+    
     ''' <summary>
     ''' Forwards to the base. To stop a call, pass the same userState object used to start it.
     ''' Its Completed handler then sees Cancelled set instead of a result.
@@ -700,3 +707,4 @@ Public Class Service
         Return false
     End Function
 End Class
+End Namespace
