@@ -1,6 +1,7 @@
 ' Part of the AFIP stubs: the parameter tables that the replacement services answer from, read
 ' from datos/tablas.txt. A line "[Table] Field;Field;..." opens a table and names its columns;
-' each line below it is one row, its values in that order, written with a decimal point.
+' each line below it is one row, its values in that order, written with a decimal point. Lines
+' that begin with # are comments.
 
 ''' <summary>
 ''' Reads the tables of tablas.txt into 002's own types.
@@ -18,7 +19,7 @@ Public Class Datos
                 filas = New List(Of String())
                 Me.tablas(cLinea.Substring(1, cLinea.IndexOf("]") - 1)) = filas
                 filas.Add(cLinea.Substring(cLinea.IndexOf("]") + 1).Trim.Split(";"c))
-            ElseIf cLinea.Trim <> "" Then
+            ElseIf cLinea.Trim <> "" AndAlso Not cLinea.StartsWith("#") Then
                 filas.Add(cLinea.Split(";"c))
             End If
         Next

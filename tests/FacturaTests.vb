@@ -26,6 +26,7 @@ Public Class FacturaTests
         Dim solicitud As New XmlDocument
         solicitud.Load(oFE.Path & "CAESolicitud.xml")
         Assert.Equal("164.83", solicitud.SelectSingleNode("//*[local-name()='ImpTotal']").InnerText)
+        Assert.Equal("15", solicitud.SelectSingleNode("//*[local-name()='CbteAsoc']/*[local-name()='Nro']").InnerText)
         Assert.Contains(oFE.Nro_CAE, File.ReadAllText(Directory.GetFiles(oFE.Path, oFE.Nro_CAE & "_*.xml").Single))
         Assert.True(oFE.ObtenerUltimoNro("1", "1"))
         Assert.Equal(nNumero, oFE.UltimoNroCpb)
