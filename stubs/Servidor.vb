@@ -11,16 +11,16 @@ Public Class Servidor
     Private ReadOnly oyente As New HttpListener
     Private Shared ReadOnly serializadores As New Dictionary(Of String, XmlSerializer)
 
-    Public ReadOnly Wsaa As New Wsaa
-    Public ReadOnly Wsfe As Wsfe
-    Public ReadOnly Padron As New PadronA4
-    Public ReadOnly Wscdc As Wscdc
+    Private ReadOnly oWsaa As New Wsaa
+    Private ReadOnly oWsfe As Wsfe
+    Private ReadOnly oPadron As New PadronA4
+    Private ReadOnly oWscdc As Wscdc
 
     Public Sub New(ByVal nPuerto As Integer)
         Dim oDatos As New Datos(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "datos"))
-        Me.Wsfe = New Wsfe(Me.Wsaa, oDatos)
-        Me.Wscdc = New Wscdc(Me.Wsfe, oDatos)
-        Me.Padron.Cargar(oDatos.Carpeta)
+        Me.oWsfe = New Wsfe(Me.oWsaa, oDatos)
+        Me.oWscdc = New Wscdc(Me.oWsfe, oDatos)
+        Me.oPadron.Cargar(oDatos.Carpeta)
         Me.oyente.Prefixes.Add("http://127.0.0.1:" & nPuerto.ToString & "/")
     End Sub
 
@@ -29,10 +29,6 @@ Public Class Servidor
         Dim hilo As New Threading.Thread(AddressOf Escuchar)
         hilo.IsBackground = True
         hilo.Start()
-    End Sub
-
-    Public Sub Detener()
-        Me.oyente.Close()
     End Sub
 
     Public Shared Sub Main(ByVal args() As String)
@@ -65,13 +61,13 @@ Public Class Servidor
             Select Case contexto.Request.Url.AbsolutePath
                 Case "/ws/services/LoginCms"
                     If op.LocalName <> "loginCms" Then Throw New InvalidOperationException("Operación desconocida: " & op.LocalName)
-                    Escribir(cuerpo, op, "loginCmsReturn", Me.Wsaa.LoginCms(Texto(op, "in0")), True)
+                    Escribir(cuerpo, op, "loginCmsReturn", Me.oWsaa.LoginCms(Texto(op, "in0")), True)
                 Case "/wsfev1/service.asmx"
-                    Escribir(cuerpo, op, op.LocalName & "Result", Me.Wsfe.Atender(op), True)
+                    Escribir(cuerpo, op, op.LocalName & "Result", Me.oWsfe.Atender(op), True)
                 Case "/sr-padron/webservices/personaServiceA4"
-                    Escribir(cuerpo, op, "personaReturn", Me.Padron.Atender(op), False)
+                    Escribir(cuerpo, op, "personaReturn", Me.oPadron.Atender(op), False)
                 Case "/WSCDC/service.asmx"
-                    Escribir(cuerpo, op, op.LocalName & "Result", Me.Wscdc.Atender(op), True)
+                    Escribir(cuerpo, op, op.LocalName & "Result", Me.oWscdc.Atender(op), True)
                 Case Else
                     Throw New InvalidOperationException("No hay servicio en " & contexto.Request.Url.AbsolutePath)
             End Select
@@ -126,7 +122,7 @@ Public Class Servidor
     ''' Writes the answer to the call op: its &lt;op&gt;Response element, in the call's namespace,
     ''' holding the result under cNombre, qualified or not.
     ''' </summary>
-    Private Sub Escribir(ByVal salida As Stream, ByVal op As XmlElement, ByVal cNombre As String, ByVal valor As Object, ByVal bCalificado As Boolean)
+    Private Shared Sub Escribir(ByVal salida As Stream, ByVal op As XmlElement, ByVal cNombre As String, ByVal valor As Object, ByVal bCalificado As Boolean)
         Dim escritor As XmlWriter = Sobre(salida)
         escritor.WriteStartElement(op.LocalName & "Response", op.NamespaceURI)
         Serializador(valor.GetType, cNombre, If(bCalificado, op.NamespaceURI, "")).Serialize(escritor, valor)
