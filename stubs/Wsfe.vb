@@ -75,15 +75,16 @@ Public Class Wsfe
         Dim errores As New List(Of WS_FE.Err)
         Dim detalles As New List(Of WS_FE.FECAEDetResponse)
         Dim cFchProceso As String = DateTime.Now.ToString("yyyyMMddHHmmss")
+        Dim cClave As String = Clave(auth.Cuit, cabecera.PtoVta, cabecera.CbteTipo)
 
         For Each detalle As WS_FE.FECAEDetRequest In pedido.FeDetReq
-            Dim fallas As List(Of WS_FE.Err) = Verificar(Clave(auth.Cuit, cabecera.PtoVta, cabecera.CbteTipo), detalle)
+            Dim fallas As List(Of WS_FE.Err) = Verificar(cClave, detalle)
             Dim respuesta As New WS_FE.FECAEDetResponse With {.Concepto = detalle.Concepto, .DocTipo = detalle.DocTipo, .DocNro = detalle.DocNro, .CbteDesde = detalle.CbteDesde, .CbteHasta = detalle.CbteHasta, .CbteFch = detalle.CbteFch, .Resultado = "R", .CAE = "", .CAEFchVto = ""}
             If fallas.Count = 0 Then
                 Dim oComprobante As New Comprobante With {.Detalle = detalle, .CAE = NuevoCAE(), .FchProceso = cFchProceso}
                 oComprobante.CAEFchVto = DateTime.ParseExact(detalle.CbteFch, "yyyyMMdd", CultureInfo.InvariantCulture).AddDays(10).ToString("yyyyMMdd")
-                Me.ultimos(Clave(auth.Cuit, cabecera.PtoVta, cabecera.CbteTipo)) = detalle.CbteHasta
-                Me.comprobantes(Clave(auth.Cuit, cabecera.PtoVta, cabecera.CbteTipo) & "|" & detalle.CbteDesde.ToString) = oComprobante
+                Me.ultimos(cClave) = detalle.CbteHasta
+                Me.comprobantes(cClave & "|" & detalle.CbteDesde.ToString) = oComprobante
                 respuesta.Resultado = "A"
                 respuesta.CAE = oComprobante.CAE
                 respuesta.CAEFchVto = oComprobante.CAEFchVto
