@@ -31,6 +31,12 @@ Public Class CorreoTests
             Dim cMensaje As String = File.ReadAllText(Directory.GetFiles(cCarpeta & "buzon/new").Single)
             Assert.Contains("X-RcptTo: uno@example.com, dos@example.com", cMensaje)
             Assert.Contains("factura.xml", cMensaje)
+
+            ' The next message goes only to its own address, with no attachment.
+            Assert.True(oFE.eMail_Direcciones("tres@example.com", ""))
+            Assert.True(oFE.eMail_Enviar("Aviso", "Sin adjuntos."), oFE.cErrorFE)
+            cMensaje = File.ReadAllText(Directory.GetFiles(cCarpeta & "buzon/new").Single(Function(c) File.ReadAllText(c).Contains("X-RcptTo: tres@example.com")))
+            Assert.DoesNotContain("factura.xml", cMensaje)
         Finally
             oSMTP.Kill()
         End Try

@@ -11,6 +11,14 @@ Public Class FacturaTests
 
         Assert.False(oFE.ObtenerUltimoNro("100000", "1"))
         Assert.Equal("Verifique el punto de venta especificado.", oFE.cErrorFE)
+
+        ' A token the service rejects, and a service that can't be reached, each give their reason.
+        oFE.Autorizacion.Token = "vencido"
+        Assert.False(oFE.ObtenerUltimoNro("2", "1"))
+        Assert.StartsWith("(600) ", oFE.cErrorFE)
+        oFE.WS.Url = SinServicio & "/wsfev1/service.asmx"
+        Assert.False(oFE.ObtenerUltimoNro("2", "1"))
+        Assert.NotEmpty(oFE.cErrorFE)
     End Sub
 
     <Fact>
@@ -35,6 +43,12 @@ Public Class FacturaTests
         Assert.StartsWith("(10016) ", oFE.cErrorFE)
         Assert.Equal("", oFE.Nro_CAE)
         Assert.Single(Directory.GetFiles(oFE.Path, "CAE_Error_*.xml"))
+
+        ' The next voucher carries only its own lines.
+        Assert.True(Facturar(oFE, "1"), oFE.cErrorFE)
+        solicitud.Load(oFE.Path & "CAESolicitud.xml")
+        Assert.Equal("160.61", solicitud.SelectSingleNode("//*[local-name()='ImpTotal']").InnerText)
+        Assert.Null(solicitud.SelectSingleNode("//*[local-name()='CbteAsoc']"))
     End Sub
 
     <Fact>

@@ -16,6 +16,8 @@ Public Class PadronTests
         Assert.Equal(215, oFE.CUIT_Regimenes(0).idRegimen)
         Assert.Equal("20111111112", oFE.CUIT_Relaciones(0).idPersonaAsociada)
         Assert.Equal(20, oFE.CUIT_Dependencia.idDependencia)
+        Assert.True(oFE.Padron_CUIT("30-71234567-1"), oFE.cErrorFE)
+        Assert.Equal("30712345671", oFE.CUIT_IDPersona)
 
         Assert.True(oFE.Padron_CUIT("20111111112"), oFE.cErrorFE)
         Assert.Equal("GOMEZ", oFE.CuitPadron.apellido)

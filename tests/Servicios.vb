@@ -9,6 +9,8 @@
 Friend Module Servicios
 
     Public Const Cuit As String = "20000000001"
+    ' Nothing listens on port 1 here: a service that can't be reached.
+    Public Const SinServicio As String = "http://127.0.0.1:1"
     Public ReadOnly Certificado As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "prueba.pfx")
     Public ReadOnly Url As String
     Public ReadOnly UrlWsaa As String

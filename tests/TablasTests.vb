@@ -8,6 +8,10 @@ Public Class TablasTests
         Assert.True(oFE.Lee_Paises(), oFE.cErrorFE)
         Assert.Contains("200; ARGENTINA", File.ReadAllLines(oFE.Path & "Países.txt"))
         Assert.True(File.Exists(oFE.Path & "Países.xml"))
+
+        oFE.WS.Url = SinServicio & "/wsfev1/service.asmx"
+        Assert.False(oFE.Lee_Puntos_Venta())
+        Assert.NotEmpty(oFE.cErrorFE)
     End Sub
 
     <Fact>

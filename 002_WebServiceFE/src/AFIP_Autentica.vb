@@ -76,9 +76,9 @@ Public Class AFIP_Autentica
             cPathCertificado = System.IO.Path.GetDirectoryName(cCertificado)
 
         Catch ex As Exception
-            ' Exceptions raised outside LoginTicket leave cError as LoginTicket set it, which may
-            ' be empty.
-            cError = objTicket.cError
+            ' LoginTicket reports its own failures through cError, so an exception here comes
+            ' from outside it, such as a Nothing password, and gives the reason.
+            cError = ex.Message
             Return False
         End Try
 

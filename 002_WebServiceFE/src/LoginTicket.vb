@@ -29,10 +29,10 @@ Class LoginTicket
     Private RutaDelCertificadoFirmante As String
     Private XmlStrLoginTicketRequestTemplate As String = "<loginTicketRequest><header><uniqueId></uniqueId><generationTime></generationTime><expirationTime></expirationTime></header><service></service></loginTicketRequest>"
     ''' <summary>
-    ''' Shared by all instances and held only in process memory, so numbering restarts at 1 in
-    ''' each new process.
+    ''' Shared by all instances and held only in process memory. Each process starts it at the
+    ''' seconds since 1970, so a new run goes on above the IDs that earlier runs sent.
     ''' </summary>
-    Private Shared _globalUniqueID As UInt32 = 0 ' Numerador secuencial
+    Private Shared _globalUniqueID As UInt32 = CUInt((DateTime.UtcNow - New DateTime(1970, 1, 1)).TotalSeconds) ' Numerador secuencial
 
     ''' <summary>
     ''' Returns the ticket response XML on success. On failure it returns the same "***Error"

@@ -26,8 +26,7 @@ Public Class WebServices_FE
     Public cPathCertificado As String = ""
 
     ''' <summary>
-    ''' Holds the WSFE ticket from Inicializar. Its cError text is copied into cErrorFE when some
-    ''' WSFE calls throw.
+    ''' Holds the WSFE ticket from Inicializar.
     ''' </summary>
     Public objTicketRespuesta As AFIP_Autentica
     Public UltimoNumeroAutorizado As WS_FE.FERecuperaLastCbteResponse
@@ -54,9 +53,10 @@ Public Class WebServices_FE
     Public nCotizaMoneda As Double
     Public TasasIVA As New TasasIVA
     ''' <summary>
-    ''' Entries are added by the Informar, SubTotalesIVA, ComprobanteAsociado and eMail_ methods. No
-    ''' member of this class removes them, so they remain for every later request on the same
-    ''' instance.
+    ''' Entries are added by the Informar, SubTotalesIVA, ComprobanteAsociado and eMail_ methods.
+    ''' Obtener_CAE empties the IVA, tax and associated-voucher tables once it has built its request,
+    ''' and eMail_Enviar the attachments and addresses once it has tried to send its message; the
+    ''' other tables remain for every later request on the same instance.
     ''' </summary>
     Public TablaAlicuotasIVA As New ArrayList
     Public TablaTributos As New ArrayList
@@ -356,7 +356,7 @@ Salida1:
             ' proxy call.
             Me.UltimoNumeroAutorizado = Me.WS.FECompUltimoAutorizado(Me.Autorizacion, Val(CStr(nPuntoVenta)), Val(CStr(nCodigoCpb)))
 
-            If Not String.IsNullOrEmpty(UltimoNumeroAutorizado.CbteNro.ToString) Then
+            If UltimoNumeroAutorizado.Errors Is Nothing Then
                 Me.UltimoNroAutorizado = UltimoNumeroAutorizado.CbteNro
             Else
                 Me.cError = "(" & UltimoNumeroAutorizado.Errors(0).Code.ToString & ") " & UltimoNumeroAutorizado.Errors(0).Msg
@@ -364,7 +364,7 @@ Salida1:
             End If
 
         Catch ex As Exception
-            Me.cError = Me.objTicketRespuesta.cError
+            Me.cError = ex.Message
             nEstado = False
         End Try
 
@@ -430,7 +430,7 @@ Salida1:
             strWriter.Close()
 
         Catch ex As Exception
-            Me.cError = Me.objTicketRespuesta.cError
+            Me.cError = If(CpbConsultaResp Is Nothing OrElse CpbConsultaResp.Errors Is Nothing, ex.Message, "(" & CpbConsultaResp.Errors(0).Code.ToString & ") " & CpbConsultaResp.Errors(0).Msg)
             estado = False
         End Try
 
@@ -651,6 +651,11 @@ Salida1:
         Detalles(0) = Detalle
         oRequest.FeDetReq = Detalles
 
+        ' The queued lines are spent on this request, so the next voucher starts with none.
+        Me.TablaAlicuotasIVA.Clear()
+        Me.TablaTributos.Clear()
+        Me.TablaCpbAsociado.Clear()
+
         ' Se solicita el CAE
         cNombre = System.DateTime.Now.ToString("yyyyMMdd") & "_" & String.Format("{0:HHmmss}", System.DateTime.Now)
 
@@ -671,7 +676,7 @@ Salida1:
             StrWrite_Solicitud.Close()
 
             ' An empty CAE means the voucher was not authorized. That path records the first
-            ' service error in cErrorFE and writes the response to a CAE_Error file.
+            ' observation or service error in cErrorFE and writes the response to a CAE_Error file.
             If oResponse.FeDetResp(0).CAE <> "" Then
 
                 Me.cNroCAE = oResponse.FeDetResp(0).CAE
@@ -685,16 +690,19 @@ Salida1:
                 strWriter.Close()
             Else
                 bResp = False
+                If oResponse.FeDetResp(0).Observaciones IsNot Nothing Then Me.cError = "(" & oResponse.FeDetResp(0).Observaciones(0).Code.ToString & ") " & oResponse.FeDetResp(0).Observaciones(0).Msg
             End If
 
         Catch ex As Exception
             bResp = False
+            Me.cError = ex.Message
         End Try
 
         ' Both a rejected voucher and an exception thrown during the call or the file writing end
-        ' up here.
+        ' up here. A service error, when there is one, takes the place of the observation or the
+        ' exception's message.
         If Not bResp Then
-            Me.cError = "(" & oResponse.Errors(0).Code.ToString & ") " & oResponse.Errors(0).Msg
+            If oResponse.Errors IsNot Nothing Then Me.cError = "(" & oResponse.Errors(0).Code.ToString & ") " & oResponse.Errors(0).Msg
             Dim oXMLSerial_Error As New XmlSerializer(oResponse.GetType)
             Dim strWriter_Error As New StreamWriter(Me.cPath & "CAE_Error_" & cNombre & ".xml")
             oXMLSerial_Error.Serialize(strWriter_Error, oResponse)
@@ -748,7 +756,8 @@ Salida1:
             punto_vta_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & PtoVtaResp.Errors(0).Code.ToString & ") " & PtoVtaResp.Errors(0).Msg
+            Me.cError = If(PtoVtaResp.Errors Is Nothing, ex.Message, "(" & PtoVtaResp.Errors(0).Code.ToString & ") " & PtoVtaResp.Errors(0).Msg)
+            punto_vta_afip.Close()
             bAutor = False
         End Try
 
@@ -796,7 +805,8 @@ Salida1:
             comp_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & CpbteTipoResp.Errors(0).Code.ToString & ") " & CpbteTipoResp.Errors(0).Msg
+            Me.cError = If(CpbteTipoResp.Errors Is Nothing, ex.Message, "(" & CpbteTipoResp.Errors(0).Code.ToString & ") " & CpbteTipoResp.Errors(0).Msg)
+            comp_afip.Close()
             bAutor = False
         End Try
 
@@ -840,7 +850,8 @@ Salida1:
             conceptos_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & ConceptoTipoResp.Errors(0).Code.ToString & ") " & ConceptoTipoResp.Errors(0).Msg
+            Me.cError = If(ConceptoTipoResp.Errors Is Nothing, ex.Message, "(" & ConceptoTipoResp.Errors(0).Code.ToString & ") " & ConceptoTipoResp.Errors(0).Msg)
+            conceptos_afip.Close()
             bAutor = False
         End Try
 
@@ -884,7 +895,8 @@ Salida1:
             docu_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & DocTipoResp.Errors(0).Code.ToString & ") " & DocTipoResp.Errors(0).Msg
+            Me.cError = If(DocTipoResp.Errors Is Nothing, ex.Message, "(" & DocTipoResp.Errors(0).Code.ToString & ") " & DocTipoResp.Errors(0).Msg)
+            docu_afip.Close()
             bAutor = False
         End Try
 
@@ -928,7 +940,8 @@ Salida1:
             IVA_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & IVATipoResp.Errors(0).Code.ToString & ") " & IVATipoResp.Errors(0).Msg
+            Me.cError = If(IVATipoResp.Errors Is Nothing, ex.Message, "(" & IVATipoResp.Errors(0).Code.ToString & ") " & IVATipoResp.Errors(0).Msg)
+            IVA_afip.Close()
             bAutor = False
         End Try
 
@@ -972,7 +985,8 @@ Salida1:
             moneda_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & monedaResp.Errors(0).Code.ToString & ") " & monedaResp.Errors(0).Msg
+            Me.cError = If(monedaResp.Errors Is Nothing, ex.Message, "(" & monedaResp.Errors(0).Code.ToString & ") " & monedaResp.Errors(0).Msg)
+            moneda_afip.Close()
             bAutor = False
         End Try
 
@@ -1016,7 +1030,8 @@ Salida1:
             opcional_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & OpcionalTipoResp.Errors(0).Code.ToString & ") " & OpcionalTipoResp.Errors(0).Msg
+            Me.cError = If(OpcionalTipoResp.Errors Is Nothing, ex.Message, "(" & OpcionalTipoResp.Errors(0).Code.ToString & ") " & OpcionalTipoResp.Errors(0).Msg)
+            opcional_afip.Close()
             bAutor = False
         End Try
 
@@ -1064,7 +1079,7 @@ Salida1:
             Tributos_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & TributosTipoResp.Errors(0).Code.ToString & ") " & TributosTipoResp.Errors(0).Msg
+            Me.cError = If(TributosTipoResp.Errors Is Nothing, ex.Message, "(" & TributosTipoResp.Errors(0).Code.ToString & ") " & TributosTipoResp.Errors(0).Msg)
             bAutor = False
         End Try
 
@@ -1106,7 +1121,7 @@ Salida1:
             Cotiza_Moneda_Nom = Me.cPath + "Cotizacion_Moneda_" + ID_Moneda + ".txt"
 
             ' Serializa la respuesta a un archivo XML, y evento de error
-            Dim strWriter As New StreamWriter(Cotiza_Moneda_Nom)
+            Dim strWriter As New StreamWriter(System.IO.Path.ChangeExtension(Cotiza_Moneda_Nom, ".xml"))
             Dim oXMLSerial As New XmlSerializer(cotizacionResp.GetType)
             oXMLSerial.Serialize(strWriter, cotizacionResp)
             strWriter.Close()
@@ -1123,7 +1138,7 @@ Salida1:
             moneda_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & cotizacionResp.Errors(0).Code.ToString & ") " & cotizacionResp.Errors(0).Msg
+            Me.cError = If(cotizacionResp.Errors Is Nothing, ex.Message, "(" & cotizacionResp.Errors(0).Code.ToString & ") " & cotizacionResp.Errors(0).Msg)
             bAutor = False
         End Try
 
@@ -1172,7 +1187,7 @@ Salida1:
             Paises_afip.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & PaisesResp.Errors(0).Code.ToString & ") " & PaisesResp.Errors(0).Msg
+            Me.cError = If(PaisesResp.Errors Is Nothing, ex.Message, "(" & PaisesResp.Errors(0).Code.ToString & ") " & PaisesResp.Errors(0).Msg)
             bAutor = False
         End Try
 
@@ -1433,7 +1448,7 @@ Salida1:
             Me.cError = "Verifique el SMTP en la configuración de su cuenta de correo."
             Return False
         End If
-        If String.IsNullOrEmpty(Me.e_nPuerto) Then
+        If Me.e_nPuerto <= 0 Then
             Me.cError = "Verifique el puerto de conexión en la configuración de su cuenta de correo."
             Return False
         End If
@@ -1478,6 +1493,13 @@ Salida1:
         Catch ex As SmtpException
             Me.cError = "(" & ex.StatusCode.ToString & ") " & ex.Message & "."
             Return False
+        Finally
+            ' Disposing the message releases the attached files. The attachments and addresses
+            ' are spent on this message, so the next one starts with none.
+            oMail.Dispose()
+            oSMTP.Dispose()
+            Me.TablaAdjuntos.Clear()
+            Me.TablaCorreos.Clear()
         End Try
 
         Return True
@@ -1549,8 +1571,8 @@ Salida1:
         Try
 
             ' Authenticates again on every verification, using the URL stored by WSCDC_Inicializa,
-            ' so that method must have run once before.
-            Me.WSCDC_Inicializa(URL_WSCDC)
+            ' so that method must have run once before. Its failure ends the verification.
+            If Not Me.WSCDC_Inicializa(URL_WSCDC) Then Return False
 
             ' cTipoServ is shared with Inicializar. After this call it holds "CAE" until
             ' Inicializar sets "wsfe" again.
@@ -1588,7 +1610,7 @@ Salida1:
             ' Only a result of "R" can make this method return False; any other result returns
             ' True. The result stays readable through WSCDC_Resultado.
             If Me.WSCDC_Resulta = "R" Then
-                If Not String.IsNullOrEmpty(WSCDC_Resultado.Errors(0).Msg) Then
+                If WSCDC_Resultado.Errors IsNot Nothing AndAlso Not String.IsNullOrEmpty(WSCDC_Resultado.Errors(0).Msg) Then
                     Me.cError = WSCDC_Resultado.Errors(0).Code.ToString & " " & WSCDC_Resultado.Errors(0).Msg
                     Return False
                 End If
@@ -1608,7 +1630,7 @@ Salida1:
     End Function
 
     ''' <summary>
-    ''' Needs WSCDC_Autoriza filled by WSCDC_Inicializa. Writes WSCDC_Modos_Autoriza_Cpb.xml and
+    ''' Needs WSCDC_Autoriza and the URL filled by WSCDC_Inicializa. Writes WSCDC_Modos_Autoriza_Cpb.xml and
     ''' .txt in cPath, with text lines "Cod; Desc".
     ''' </summary>
     Public Function WSCDC_Modos_Autoriza_Cpb() As Boolean
@@ -1627,6 +1649,7 @@ Salida1:
 
         Try
 
+            WSCDC_Servicio.Url = Me.URL_WSCDC
             WSCDC_ModosResultado = WSCDC_Servicio.ComprobantesModalidadConsultar(Me.WSCDC_Autoriza)
 
             ' Escribe el resultado en formato XML
@@ -1650,7 +1673,7 @@ Salida1:
             salidaModos.Close()
 
         Catch ex As Exception
-            Me.cError = "(" & WSCDC_ModosResultado.Errors(0).Code.ToString & ") " & WSCDC_ModosResultado.Errors(0).Msg
+            Me.cError = If(WSCDC_ModosResultado.Errors Is Nothing, ex.Message, "(" & WSCDC_ModosResultado.Errors(0).Code.ToString & ") " & WSCDC_ModosResultado.Errors(0).Msg)
             bAutor = False
         End Try
 
@@ -1721,8 +1744,8 @@ Salida1:
         Try
 
             ' Val turns both CUIT strings into numbers, reading only up to the first character
-            ' that is not part of a number.
-            oCUIT = oPadron_AFIP.getPersona(Me.oWS_CUIT_Token, Me.oWS_CUIT_Sign, Val(Me.oWS_CUIT_cCUITRepresentado), Val(CUIT))
+            ' that is not part of a number, so the dashes of the queried CUIT are taken out first.
+            oCUIT = oPadron_AFIP.getPersona(Me.oWS_CUIT_Token, Me.oWS_CUIT_Sign, Val(Me.oWS_CUIT_cCUITRepresentado), Val(CUIT.Replace("-", "")))
             Me.oPersona = oCUIT.persona
 
         Catch ex As Exception
