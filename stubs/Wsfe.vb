@@ -72,13 +72,13 @@ Public Class Wsfe
     Private Function Solicitar(ByVal op As XmlElement, ByVal auth As WS_FE.FEAuthRequest) As Object
         Dim pedido As WS_FE.FECAERequest = Servidor.Leer(Of WS_FE.FECAERequest)(op, "FeCAEReq")
         Dim cabecera As WS_FE.FECAECabRequest = pedido.FeCabReq
-        Dim errores As New List(Of WS_FE.Err)
+        Dim bRechazo As Boolean = False
         Dim detalles As New List(Of WS_FE.FECAEDetResponse)
         Dim cFchProceso As String = DateTime.Now.ToString("yyyyMMddHHmmss")
         Dim cClave As String = Clave(auth.Cuit, cabecera.PtoVta, cabecera.CbteTipo)
 
         For Each detalle As WS_FE.FECAEDetRequest In pedido.FeDetReq
-            Dim fallas As List(Of WS_FE.Err) = Verificar(cClave, detalle)
+            Dim fallas As List(Of WS_FE.Obs) = Verificar(cClave, detalle)
             Dim respuesta As New WS_FE.FECAEDetResponse With {.Concepto = detalle.Concepto, .DocTipo = detalle.DocTipo, .DocNro = detalle.DocNro, .CbteDesde = detalle.CbteDesde, .CbteHasta = detalle.CbteHasta, .CbteFch = detalle.CbteFch, .Resultado = "R", .CAE = "", .CAEFchVto = ""}
             If fallas.Count = 0 Then
                 Dim oComprobante As New Comprobante With {.Detalle = detalle, .CAE = NuevoCAE(), .FchProceso = cFchProceso}
@@ -89,14 +89,17 @@ Public Class Wsfe
                 respuesta.CAE = oComprobante.CAE
                 respuesta.CAEFchVto = oComprobante.CAEFchVto
             End If
-            errores.AddRange(fallas)
+            If fallas.Count > 0 Then
+                ' As AFIP does, what is wrong with a voucher comes back as its observations.
+                respuesta.Observaciones = fallas.ToArray
+                bRechazo = True
+            End If
             detalles.Add(respuesta)
         Next
 
         Dim resultado As New WS_FE.FECAEResponse
-        resultado.FeCabResp = New WS_FE.FECAECabResponse With {.Cuit = auth.Cuit, .PtoVta = cabecera.PtoVta, .CbteTipo = cabecera.CbteTipo, .FchProceso = cFchProceso, .CantReg = cabecera.CantReg, .Resultado = If(errores.Count = 0, "A", "R"), .Reproceso = "N"}
+        resultado.FeCabResp = New WS_FE.FECAECabResponse With {.Cuit = auth.Cuit, .PtoVta = cabecera.PtoVta, .CbteTipo = cabecera.CbteTipo, .FchProceso = cFchProceso, .CantReg = cabecera.CantReg, .Resultado = If(bRechazo, "R", "A"), .Reproceso = "N"}
         resultado.FeDetResp = detalles.ToArray
-        If errores.Count > 0 Then resultado.Errors = errores.ToArray
         Return resultado
     End Function
 
@@ -105,24 +108,24 @@ Public Class Wsfe
     ''' base times the rate of its Id, the totals the sums of their lines, the date a date and the
     ''' currency one of the table. Amounts are compared to the cent.
     ''' </summary>
-    Private Function Verificar(ByVal cClave As String, ByVal detalle As WS_FE.FECAEDetRequest) As List(Of WS_FE.Err)
-        Dim fallas As New List(Of WS_FE.Err)
+    Private Function Verificar(ByVal cClave As String, ByVal detalle As WS_FE.FECAEDetRequest) As List(Of WS_FE.Obs)
+        Dim fallas As New List(Of WS_FE.Obs)
         Dim fecha As DateTime
 
         If detalle.CbteDesde <> Ultimo(cClave) + 1 OrElse detalle.CbteHasta <> detalle.CbteDesde Then
-            fallas.Add(Falla(10016, "El número de comprobante " & detalle.CbteDesde.ToString & " no es el próximo a autorizar, " & (Ultimo(cClave) + 1).ToString & "."))
+            fallas.Add(Observacion(10016, "El número de comprobante " & detalle.CbteDesde.ToString & " no es el próximo a autorizar, " & (Ultimo(cClave) + 1).ToString & "."))
         End If
         If Not DateTime.TryParseExact(detalle.CbteFch, "yyyyMMdd", CultureInfo.InvariantCulture, DateTimeStyles.None, fecha) Then
-            fallas.Add(Falla(10015, "La fecha del comprobante (CbteFch) debe tener el formato yyyymmdd."))
+            fallas.Add(Observacion(10015, "La fecha del comprobante (CbteFch) debe tener el formato yyyymmdd."))
         End If
 
         Dim nNeto As Double = 0, nIva As Double = 0, nTributos As Double = 0
         For Each alicuota As WS_FE.AlicIva In If(detalle.Iva, New WS_FE.AlicIva() {})
             Dim tasa As WS_FE.IvaTipo = Me.datos.Filas(Of WS_FE.IvaTipo)().FirstOrDefault(Function(t) t.Id = alicuota.Id.ToString)
             If tasa Is Nothing Then
-                fallas.Add(Falla(10018, "La alícuota de IVA " & alicuota.Id.ToString & " no existe."))
+                fallas.Add(Observacion(10018, "La alícuota de IVA " & alicuota.Id.ToString & " no existe."))
             ElseIf Not Igual(alicuota.BaseImp * Double.Parse(tasa.Desc.TrimEnd("%"c), CultureInfo.InvariantCulture) / 100, alicuota.Importe) Then
-                fallas.Add(Falla(10051, "El importe de IVA de la alícuota " & alicuota.Id.ToString & " no es su base imponible por el " & tasa.Desc & "."))
+                fallas.Add(Observacion(10051, "El importe de IVA de la alícuota " & alicuota.Id.ToString & " no es su base imponible por el " & tasa.Desc & "."))
             End If
             nNeto += alicuota.BaseImp
             nIva += alicuota.Importe
@@ -131,14 +134,14 @@ Public Class Wsfe
             nTributos += tributo.Importe
         Next
 
-        If Not Igual(nNeto, detalle.ImpNeto) Then fallas.Add(Falla(10048, "ImpNeto no es la suma de las bases imponibles de IVA."))
-        If Not Igual(nIva, detalle.ImpIVA) Then fallas.Add(Falla(10047, "ImpIVA no es la suma de los importes de IVA."))
-        If Not Igual(nTributos, detalle.ImpTrib) Then fallas.Add(Falla(10045, "ImpTrib no es la suma de los importes de los tributos."))
+        If Not Igual(nNeto, detalle.ImpNeto) Then fallas.Add(Observacion(10048, "ImpNeto no es la suma de las bases imponibles de IVA."))
+        If Not Igual(nIva, detalle.ImpIVA) Then fallas.Add(Observacion(10047, "ImpIVA no es la suma de los importes de IVA."))
+        If Not Igual(nTributos, detalle.ImpTrib) Then fallas.Add(Observacion(10045, "ImpTrib no es la suma de los importes de los tributos."))
         If Not Igual(detalle.ImpTotConc + detalle.ImpNeto + detalle.ImpOpEx + detalle.ImpTrib + detalle.ImpIVA, detalle.ImpTotal) Then
-            fallas.Add(Falla(10044, "ImpTotal no es la suma de ImpTotConc, ImpNeto, ImpOpEx, ImpTrib e ImpIVA."))
+            fallas.Add(Observacion(10044, "ImpTotal no es la suma de ImpTotConc, ImpNeto, ImpOpEx, ImpTrib e ImpIVA."))
         End If
         If Not Me.datos.Filas(Of WS_FE.Moneda)().Any(Function(m) m.Id = detalle.MonId) Then
-            fallas.Add(Falla(10038, "La moneda " & detalle.MonId & " no existe."))
+            fallas.Add(Observacion(10038, "La moneda " & detalle.MonId & " no existe."))
         End If
         Return fallas
     End Function
@@ -192,6 +195,10 @@ Public Class Wsfe
 
     Private Shared Function Igual(ByVal nImporte As Double, ByVal nOtro As Double) As Boolean
         Return Math.Abs(Math.Round(nImporte, 2) - Math.Round(nOtro, 2)) < 0.005
+    End Function
+
+    Private Shared Function Observacion(ByVal nCodigo As Integer, ByVal cMensaje As String) As WS_FE.Obs
+        Return New WS_FE.Obs With {.Code = nCodigo, .Msg = cMensaje}
     End Function
 
     Private Shared Function Falla(ByVal nCodigo As Integer, ByVal cMensaje As String) As WS_FE.Err
