@@ -1139,6 +1139,7 @@ Salida1:
 
         Catch ex As Exception
             Me.cError = If(cotizacionResp.Errors Is Nothing, ex.Message, "(" & cotizacionResp.Errors(0).Code.ToString & ") " & cotizacionResp.Errors(0).Msg)
+            If moneda_afip IsNot Nothing Then moneda_afip.Close()
             bAutor = False
         End Try
 
