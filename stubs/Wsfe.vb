@@ -88,8 +88,7 @@ Public Class Wsfe
                 respuesta.Resultado = "A"
                 respuesta.CAE = oComprobante.CAE
                 respuesta.CAEFchVto = oComprobante.CAEFchVto
-            End If
-            If fallas.Count > 0 Then
+            Else
                 ' As AFIP does, what is wrong with a voucher comes back as its observations.
                 respuesta.Observaciones = fallas.ToArray
                 bRechazo = True

@@ -1631,8 +1631,8 @@ Salida1:
     End Function
 
     ''' <summary>
-    ''' Needs WSCDC_Autoriza and the URL filled by WSCDC_Inicializa. Writes WSCDC_Modos_Autoriza_Cpb.xml and
-    ''' .txt in cPath, with text lines "Cod; Desc".
+    ''' Needs WSCDC_Autoriza and the URL filled by WSCDC_Inicializa. Writes
+    ''' WSCDC_Modos_Autoriza_Cpb.xml and .txt in cPath, with text lines "Cod; Desc".
     ''' </summary>
     Public Function WSCDC_Modos_Autoriza_Cpb() As Boolean
 
