@@ -352,9 +352,8 @@ Salida1:
 
         Try
 
-            ' Val(CStr(...)) yields a Double that is narrowed to the Integer parameters of the
-            ' proxy call.
-            Me.UltimoNumeroAutorizado = Me.WS.FECompUltimoAutorizado(Me.Autorizacion, Val(CStr(nPuntoVenta)), Val(CStr(nCodigoCpb)))
+            ' Val yields a Double that is narrowed to the Integer parameters of the proxy call.
+            Me.UltimoNumeroAutorizado = Me.WS.FECompUltimoAutorizado(Me.Autorizacion, Val(nPuntoVenta), Val(nCodigoCpb))
 
             If UltimoNumeroAutorizado.Errors Is Nothing Then
                 Me.UltimoNroAutorizado = UltimoNumeroAutorizado.CbteNro
@@ -386,7 +385,6 @@ Salida1:
 
         Dim estado As Boolean
         Dim CpbConsultaReq As WS_FE.FECompConsultaReq
-        Dim CpbConsultaReqEnvia As WS_FE.FECompConsultaReq
         Dim CpbConsultaResp As WS_FE.FECompConsultaResponse
         Dim strWriter As StreamWriter
         Dim XMLSerial As XmlSerializer
@@ -406,16 +404,14 @@ Salida1:
         End If
 
         estado = True
-        CpbConsultaReqEnvia = New WS_FE.FECompConsultaReq
         CpbConsultaReq = New WS_FE.FECompConsultaReq
         cNombre = ""
 
         Try
 
-            CpbConsultaReqEnvia.PtoVta = nPuntoVenta
-            CpbConsultaReqEnvia.CbteTipo = nTipoCpb
-            CpbConsultaReqEnvia.CbteNro = nNroCpb
-            CpbConsultaReq = CpbConsultaReqEnvia
+            CpbConsultaReq.PtoVta = nPuntoVenta
+            CpbConsultaReq.CbteTipo = nTipoCpb
+            CpbConsultaReq.CbteNro = nNroCpb
 
             CpbConsultaResp = Me.WS.FECompConsultar(Me.Autorizacion, CpbConsultaReq)
 
@@ -557,7 +553,7 @@ Salida1:
             ' Each tributo amount is rounded to two decimals before it is added, so the total
             ' equals the sum of the rounded lines. Two lines of 1.004 give 1.00 + 1.00 = 2.00,
             ' while rounding the raw sum would give 2.01.
-            nTotImpTrib = nTotImpTrib + System.Math.Round(CDbl(CType(TablaTributos.Item(nX), Tributos).Importe), 2)
+            nTotImpTrib = nTotImpTrib + System.Math.Round(CType(TablaTributos.Item(nX), Tributos).Importe, 2)
         Next
 
         ' Asigna las alícuotas y sus importes a la solicitud
@@ -571,8 +567,8 @@ Salida1:
             ImporteIVA_A(nX) = ImporteIVA
             ' Base amounts and IVA amounts are rounded per line for the same reason. ImpNeto and
             ' ImpIVA then match the sums of the rounded Iva entries actually sent.
-            nTotNetosGravados = nTotNetosGravados + System.Math.Round(CDbl(CType(TablaAlicuotasIVA.Item(nX), TasasIVA).BaseImp), 2)
-            nTotImpIVA = nTotImpIVA + System.Math.Round(CDbl(CType(TablaAlicuotasIVA.Item(nX), TasasIVA).Importe), 2)
+            nTotNetosGravados = nTotNetosGravados + System.Math.Round(CType(TablaAlicuotasIVA.Item(nX), TasasIVA).BaseImp, 2)
+            nTotImpIVA = nTotImpIVA + System.Math.Round(CType(TablaAlicuotasIVA.Item(nX), TasasIVA).Importe, 2)
         Next
 
         ' Asigna, de ser necesario, el array de cabecera
@@ -619,7 +615,7 @@ Salida1:
             .CbteDesde = CType(CpbNro, Int64)
             .CbteHasta = CType(CpbNro, Int64)
             .CbteFch = CpbFecha
-            .ImpTotal = System.Math.Round(CDbl(nTotalCpb), 2)
+            .ImpTotal = System.Math.Round(nTotalCpb, 2)
             .ImpTotConc = System.Math.Round(Convert.ToDouble(ImpNetoNoGrav), 2)
             .ImpNeto = System.Math.Round(nTotNetosGravados, 2)
             .ImpOpEx = System.Math.Round(Convert.ToDouble(ImpExento), 2)
