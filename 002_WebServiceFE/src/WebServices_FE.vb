@@ -535,20 +535,20 @@ Salida1:
         Dim nTotalCpb As Double
 
         Dim TribItem() As WS_FE.Tributo
-        Dim Tributos As New WS_FE.Tributo
+        Dim oTributo As WS_FE.Tributo
 
         ' Asigna los tributos recibidos en el registro de la tabla.
         TribItem = New WS_FE.Tributo(TablaTributos.Count - 1) {}
         For nX = 0 To TablaTributos.Count - 1
             ' A fresh Tributo per pass keeps the array entries independent of each other.
-            Tributos = New WS_FE.Tributo
-            Tributos.Id = CType(TablaTributos.Item(nX), Tributos).Id
-            Tributos.Desc = CType(TablaTributos.Item(nX), Tributos).Desc
-            Tributos.BaseImp = CType(TablaTributos.Item(nX), Tributos).BaseImp
-            Tributos.Alic = CType(TablaTributos.Item(nX), Tributos).Alic
-            Tributos.Importe = CType(TablaTributos.Item(nX), Tributos).Importe
+            oTributo = New WS_FE.Tributo
+            oTributo.Id = CType(TablaTributos.Item(nX), Tributos).Id
+            oTributo.Desc = CType(TablaTributos.Item(nX), Tributos).Desc
+            oTributo.BaseImp = CType(TablaTributos.Item(nX), Tributos).BaseImp
+            oTributo.Alic = CType(TablaTributos.Item(nX), Tributos).Alic
+            oTributo.Importe = CType(TablaTributos.Item(nX), Tributos).Importe
 
-            TribItem(nX) = Tributos
+            TribItem(nX) = oTributo
 
             ' Each tributo amount is rounded to two decimals before it is added, so the total
             ' equals the sum of the rounded lines. Two lines of 1.004 give 1.00 + 1.00 = 2.00,
@@ -584,17 +584,16 @@ Salida1:
 
         ' Asigna, de ser necesario, los objetos múltiples del tipo cabecera
         ReDim CbteAsoc(nCantReg)
-        Dim nYx As Integer
         Dim CbteAsocAntEnvia As New WS_FE.CbteAsoc
         If Me.TablaCpbAsociado.Count > 0 Then
-            For nYx = 0 To Me.TablaCpbAsociado.Count - 1
+            For nX = 0 To Me.TablaCpbAsociado.Count - 1
                 ' A new CbteAsoc is created on every pass so each array slot is a separate object.
                 ' Reusing one instance would leave every slot pointing at the last voucher.
                 CbteAsocAntEnvia = New WS_FE.CbteAsoc
-                CbteAsocAntEnvia.Tipo = CType(Me.TablaCpbAsociado.Item(nYx), ComprobanteAsociado).Codigo
-                CbteAsocAntEnvia.PtoVta = CType(Me.TablaCpbAsociado.Item(nYx), ComprobanteAsociado).PVenta
-                CbteAsocAntEnvia.Nro = CType(Me.TablaCpbAsociado.Item(nYx), ComprobanteAsociado).NroComprobante
-                CbteAsoc(nYx) = CbteAsocAntEnvia
+                CbteAsocAntEnvia.Tipo = CType(Me.TablaCpbAsociado.Item(nX), ComprobanteAsociado).Codigo
+                CbteAsocAntEnvia.PtoVta = CType(Me.TablaCpbAsociado.Item(nX), ComprobanteAsociado).PVenta
+                CbteAsocAntEnvia.Nro = CType(Me.TablaCpbAsociado.Item(nX), ComprobanteAsociado).NroComprobante
+                CbteAsoc(nX) = CbteAsocAntEnvia
             Next
         End If
 
@@ -1560,7 +1559,7 @@ Salida1:
         Dim XMLSerial As XmlSerializer
 
         Dim WSCDC_Comprobante As New WS_Verifica_CPB.CmpDatos
-        Dim WSCDC_Resultado As New WS_Verifica_CPB.CmpResponse
+        Dim WSCDC_Respuesta As New WS_Verifica_CPB.CmpResponse
         Dim WSCDC_Servicio As New WS_Verifica_CPB.Service
 
         cNombre = ""
@@ -1592,27 +1591,27 @@ Salida1:
             WSCDC_Comprobante.DocTipoReceptor = "80"
 
             ' Envía el requerimiento para obtener los comprobantes vigentes
-            WSCDC_Resultado = WSCDC_Servicio.ComprobanteConstatar(Me.WSCDC_Autoriza, WSCDC_Comprobante)
+            WSCDC_Respuesta = WSCDC_Servicio.ComprobanteConstatar(Me.WSCDC_Autoriza, WSCDC_Comprobante)
 
             ' Mándalo a guardar en el disco.
             cNombre = "WSCDC.XML"
             ' The file name is fixed, so each verification replaces WSCDC.XML.
             strWriter = New StreamWriter(Me.cPath & cNombre)
-            XMLSerial = New XmlSerializer(WSCDC_Resultado.GetType)
-            XMLSerial.Serialize(strWriter, WSCDC_Resultado)
+            XMLSerial = New XmlSerializer(WSCDC_Respuesta.GetType)
+            XMLSerial.Serialize(strWriter, WSCDC_Respuesta)
             strWriter.Close()
 
             ' Coteja errores
-            Me.WSCDC_Resulta = WSCDC_Resultado.Resultado
+            Me.WSCDC_Resulta = WSCDC_Respuesta.Resultado
             ' Only a result of "R" can make this method return False; any other result returns
             ' True. The result stays readable through WSCDC_Resultado.
             If Me.WSCDC_Resulta = "R" Then
-                If WSCDC_Resultado.Errors IsNot Nothing AndAlso Not String.IsNullOrEmpty(WSCDC_Resultado.Errors(0).Msg) Then
-                    Me.cError = WSCDC_Resultado.Errors(0).Code.ToString & " " & WSCDC_Resultado.Errors(0).Msg
+                If WSCDC_Respuesta.Errors IsNot Nothing AndAlso Not String.IsNullOrEmpty(WSCDC_Respuesta.Errors(0).Msg) Then
+                    Me.cError = WSCDC_Respuesta.Errors(0).Code.ToString & " " & WSCDC_Respuesta.Errors(0).Msg
                     Return False
                 End If
-                If Not String.IsNullOrEmpty(WSCDC_Resultado.Observaciones(0).Msg) Then
-                    Me.cError = WSCDC_Resultado.Observaciones(0).Code.ToString & " " & WSCDC_Resultado.Observaciones(0).Msg
+                If Not String.IsNullOrEmpty(WSCDC_Respuesta.Observaciones(0).Msg) Then
+                    Me.cError = WSCDC_Respuesta.Observaciones(0).Code.ToString & " " & WSCDC_Respuesta.Observaciones(0).Msg
                     Return False
                 End If
             End If
