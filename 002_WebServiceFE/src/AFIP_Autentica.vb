@@ -25,7 +25,7 @@ Public Class AFIP_Autentica
     ''' </summary>
     Public Function Init_WSAA(ByVal cURLAutentica As String, ByVal cServicio As String, ByVal cCertificado As String, ByVal cPassword As String, ByVal cCUIT As String, ByVal cLicenciaXML As String, ByVal cPath As String) As Boolean
 
-        Dim strPassword As New Security.SecureString()
+        Dim strPassword As Security.SecureString
 
         If String.IsNullOrEmpty(cURLAutentica) Then
             ' An empty URL falls back to this fixed service address.
@@ -90,9 +90,8 @@ Public Class AFIP_Autentica
     ''' relies on this to decide whether to pass the password.
     ''' </summary>
     Public Function Str_To_Security(ByVal cPassword As String)
-        Dim chars As Char() = cPassword.ToCharArray()
         Dim pass As New Security.SecureString
-        For Each c As Char In chars
+        For Each c As Char In cPassword
             pass.AppendChar(c)
         Next c
         If pass.Length > 0 Then

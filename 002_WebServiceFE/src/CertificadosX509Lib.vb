@@ -35,18 +35,16 @@ Friend Class CertificadosX509Lib
 
     Public Shared Function ObtieneCertificadoDesdeArchivo(ByVal argArchivo As String, ByVal argPassword As SecureString) As X509Certificate2
         ' Trato de obtener el certificado
-        Dim x509cert As X509Certificate2
         Try
             ' Str_To_Security makes the password read-only only when it is non-empty. An empty
             ' password therefore imports the file without one.
             If argPassword.IsReadOnly Then
                 ' Levanto certificado de disco
-                x509cert = New X509Certificate2(My.Computer.FileSystem.ReadAllBytes(argArchivo), argPassword, X509KeyStorageFlags.PersistKeySet)
+                Return New X509Certificate2(My.Computer.FileSystem.ReadAllBytes(argArchivo), argPassword, X509KeyStorageFlags.PersistKeySet)
             Else
                 ' Levanto certificado de disco
-                x509cert = New X509Certificate2(My.Computer.FileSystem.ReadAllBytes(argArchivo))
+                Return New X509Certificate2(My.Computer.FileSystem.ReadAllBytes(argArchivo))
             End If
-            Return x509cert
         Catch excepcionImportandoCertificado As Exception
             Return Nothing
         End Try

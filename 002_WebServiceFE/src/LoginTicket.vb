@@ -80,9 +80,7 @@ Class LoginTicket
 
                     ' The cached path returns the document as rewritten by XmlTextWriter,
                     ' without sending a request or advancing the counter.
-                    Dim cTicketResponseXML As String = tWriter.ToString()
-
-                    Return cTicketResponseXML
+                    Return tWriter.ToString()
                 End If
             End If
 
@@ -121,10 +119,9 @@ Class LoginTicket
             Dim certFirmante As X509Certificate2 = CertificadosX509Lib.ObtieneCertificadoDesdeArchivo(RutaDelCertificadoFirmante, argPassword)
 
             ' Convierto el login ticket request a bytes, para firmar
-            Dim EncodedTicketRequestXml As Encoding = Encoding.UTF8
             ' The signature covers exactly these UTF-8 bytes of OuterXml, so the request
             ' document must not change after this point.
-            Dim bytesTicketRequestXml() As Byte = EncodedTicketRequestXml.GetBytes(XmlLoginTicketRequest.OuterXml)
+            Dim bytesTicketRequestXml() As Byte = Encoding.UTF8.GetBytes(XmlLoginTicketRequest.OuterXml)
             ' Firmo el msg y paso a Base64 para usar en el servicio web
             ' Finalmente, tenemos el login ticket request firmado en Base64, para enviar al WSAA
             Dim cmsFirmadoPkcs7 As Byte() = CertificadosX509Lib.FirmaBytesMensaje(bytesTicketRequestXml, certFirmante)
