@@ -423,11 +423,9 @@ Public Class Form1
         ' Format with "yyyyMMdd" gives eight digits with no separators, padding month and day to
         ' two digits each.
         Referencia = Format(dfe.Date, "yyyyMMdd")
-        ' In `UltimoCpb + 1.ToString`, `1.ToString` binds first, and VB then adds the string "1"
-        ' to the Integer as a number, so the request uses the next invoice number (a last number
-        ' of 41 sends 42). The same Referencia, eight digits year-month-day, fills all four date
-        ' arguments.
-        Inicializar_Ok = oFE.Obtener_CAE("1", "1", "1", "80", "30000000001", UltimoCpb + 1.ToString, "0", "0", Referencia, Referencia, Referencia, Referencia, "1", "PES")
+        ' The request uses the next invoice number. The same Referencia, eight digits
+        ' year-month-day, fills all four date arguments.
+        Inicializar_Ok = oFE.Obtener_CAE("1", "1", "1", "80", "30000000001", (UltimoCpb + 1).ToString, "0", "0", Referencia, Referencia, Referencia, Referencia, "1", "PES")
 
         If Inicializar_Ok = False Then
             MessageBox.Show(oFE.cErrorFE)
