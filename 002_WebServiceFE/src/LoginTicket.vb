@@ -98,7 +98,7 @@ Class LoginTicket
             Dim xmlNodoExpirationTime As XmlNode = XmlLoginTicketRequest.SelectSingleNode("//expirationTime")
             Dim xmlNodoService As XmlNode = XmlLoginTicketRequest.SelectSingleNode("//service")
 
-            ' PASO 3: Lleno el Login Ticket Request antes de firmar
+            ' Lleno el Login Ticket Request antes de firmar
             xmlNodoGenerationTime.InnerText = DateTime.Now.AddMinutes(-10).ToString("s")
             xmlNodoExpirationTime.InnerText = DateTime.Now.AddMinutes(+10).ToString("s")
             ' The UInt32 is turned into text by implicit conversion.
